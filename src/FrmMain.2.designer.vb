@@ -1,0 +1,55 @@
+Partial Class FrmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TimerDisplay As System.Windows.Forms.Timer
+    Friend WithEvents MnuFile As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuEdit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuUnit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuUnitTesla As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuUnitGauss As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuUnitAmperePerMeter As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuUnitOersted As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuRange As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuOptions As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuSettings As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuHelp As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuOptionsLanguage As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuFileNewList As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuFileOpenList As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuLanguageGerman As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuLanguageEnglish As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuOptionsDisplay As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuOptionsTimer As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuSettingsFilter As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents StatusStrip1 As System.Windows.Forms.StatusStrip
+    Friend WithEvents StatusLabelFilter As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents MnuDisplayBlackOnWhite As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuDisplayWhiteOnBlue As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuDisplayBlackOnYellow As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuDisplayColorSystem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuHelpAbout As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuSettingsZero As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuSettingsRelative As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuFileSaveList As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MnuFileExit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SaveFileDialog1 As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents MnuEditCut As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuEditCopy As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuEditPaste As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuUnitAmperePerCentimeter As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuSettingsSampling As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuSpeed4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuSpeed6 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuSpeed8 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuSpeed10 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuSpeed12 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuSpeed16a As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuSpeed16b As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuSpeed19 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuSpeed33 As System.Windows.Forms.ToolStripMenuItem
+End Class
