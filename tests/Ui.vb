@@ -1,0 +1,83 @@
+Imports System.IO
+
+''' <summary>
+''' Drives the program's windows as a user does, on the test's thread: the main window is
+''' My.Forms' FrmMain as the start makes it, the field is the stand-in probe's PROBE_FIELD file, and
+''' a modal window that a click opens is answered while the click waits for it.
+''' </summary>
+Public MustInherit Class Ui
+    Implements IDisposable
+
+    Private ReadOnly fieldFile As String = Path.GetTempFileName()
+
+    Protected Sub New()
+        MySettings.Default.Reset()
+        Environment.SetEnvironmentVariable("PROBE_COUNT", Nothing)
+        Environment.SetEnvironmentVariable("PROBE_FIELD", fieldFile)
+        SetField("0")
+    End Sub
+
+    Friend Shared ReadOnly Property Settings As MySettings
+        Get
+            Return MySettings.Default
+        End Get
+    End Property
+
+    Protected Sub SetField(text As String)
+        File.WriteAllText(fieldFile, text)
+    End Sub
+
+    ''' <summary>
+    ''' The main window, loaded and showing its first reading.
+    ''' </summary>
+    Protected Function Start() As FrmMain
+        Dim main As FrmMain = MyProject.Forms.FrmMain
+        main.Show()
+        WaitFor(Function() main.LabelDisplay.Text <> "")
+        Return main
+    End Function
+
+    ''' <summary>
+    ''' Pumps the windows' messages until condition holds, for at most five seconds.
+    ''' </summary>
+    Protected Shared Sub WaitFor(condition As Func(Of Boolean))
+        Dim limit As Date = Now.AddSeconds(5)
+        Do Until condition() OrElse Now > limit
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        Loop
+        Assert.True(condition(), "timed out")
+    End Sub
+
+    ''' <summary>
+    ''' Waits until the display shows a new reading, and gives it.
+    ''' </summary>
+    Protected Shared Function NextReading(main As FrmMain) As String
+        main.LabelDisplay.Text = ""
+        WaitFor(Function() main.LabelDisplay.Text <> "")
+        Return main.LabelDisplay.Text
+    End Function
+
+    ''' <summary>
+    ''' Lets answer handle the next modal window of type T that shows.
+    ''' </summary>
+    Protected Shared Sub Answer(Of T As Form)(answer As Action(Of T))
+        Dim timer As New Timer With {.Interval = 20}
+        AddHandler timer.Tick,
+            Sub()
+                Dim window As T = Application.OpenForms.OfType(Of T)().LastOrDefault(Function(f) f.Modal AndAlso f.Visible)
+                If window Is Nothing Then Return
+                timer.Dispose()
+                answer(window)
+            End Sub
+        timer.Start()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        For Each window As Form In Application.OpenForms.OfType(Of Form)().ToArray()
+            window.Close()
+        Next
+        Application.DoEvents()
+        File.Delete(fieldFile)
+    End Sub
+End Class
