@@ -47,7 +47,7 @@ Public Class DlgRelative
 
             Select Case unit
                 Case "T"
-                    If value >= 1.999 Or value < -1.999 Then
+                    If value > 1.999 Or value < -1.999 Then
                         ErrorProvider1.SetError(ctrl, "-1.999 T ≤ x ≤ 1.999 T")
                         Return True
                     End If ' T

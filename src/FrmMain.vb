@@ -49,6 +49,17 @@ Partial Public Class FrmMain
     ''' Settings.Language of MnuLanguageGerman, MnuLanguageEnglish and MnuLanguageFrench.
     ''' </summary>
     Private ReadOnly languages() As String = {"de-DE", "en-US", "fr-FR"}
+    ''' <summary>
+    ''' LabelDisplay's colours for Settings.DisplayColor 0 to 3: system, black on white, white on
+    ''' blue, black on yellow.
+    ''' </summary>
+    Private ReadOnly backColors() As Color = {SystemColors.Window, Color.White, Color.Blue, Color.Yellow}
+    Private ReadOnly foreColors() As Color = {SystemColors.WindowText, Color.Black, Color.White, Color.Black}
+    ''' <summary>
+    ''' The highest and lowest reading shown since maxReset, in the shown unit.
+    ''' </summary>
+    Private maxValue As Double
+    Private minValue As Double
 
 #End Region
 
@@ -62,8 +73,18 @@ Partial Public Class FrmMain
         Next
         ShowTexts()
         CheckItem(MnuUnit, My.Settings.Unit)
+        CheckItem(MnuSettingsSampling, 15 - My.Settings.Speed)
+        ShowColors()
+        ShowMax(My.Settings.MaxEnabled)
+        MnuOptionsLimit.Checked = My.Settings.LimitEnabled
+        ' What only a probe can do is off in demo.
+        MnuSettingsZero.Enabled = Not demo
+        MnuSettingsLinearization.Enabled = Not demo
+        MnuSettingsTemperature.Enabled = Not demo
+        ranges = New Single() {}
         If Not demo Then ComboBoxSerNo.SelectedIndex = 0
         ShowStatus()
+        maxReset = True
         TimerDisplay.Interval = 250
         TimerDisplay.Enabled = Not demo
     End Sub
@@ -77,14 +98,61 @@ Partial Public Class FrmMain
 
 #Region "Reading"
 
+    ''' <summary>
+    ''' Makes the chosen probe myProbe: its ranges go into the Range menu after SepRange, its
+    ''' corrections into the Settings menu, and the kept filter and speed are sent to it.
+    ''' </summary>
     Private Sub ComboBoxSerNo_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBoxSerNo.SelectedIndexChanged
         myProbe = myProbes(ComboBoxSerNo.SelectedIndex)
         DropDownButtonProbes.Text = myProbe.GetName() & " " & myProbe.GetSerialNumber()
+        ranges = myProbe.GetRanges()
+        ReDim offsets(ranges.Length - 1)
+        Do While MnuRange.DropDownItems.Count > 2
+            MnuRange.DropDownItems.RemoveAt(2)
+        Loop
+        For i As Integer = 0 To ranges.Length - 1
+            Dim label As String = If(ranges(i) < 1, CSng(ranges(i) * 1000) & " mT", ranges(i) & " T")
+            MnuRange.DropDownItems.Add(New ToolStripMenuItem(label, Nothing, AddressOf MnuRange_Click) With {.Tag = i})
+        Next
+        If My.Settings.Range >= ranges.Length Then My.Settings.Range = -1
+        CheckItem(MnuRange, If(My.Settings.Range < 0, 0, My.Settings.Range + 2))
+        MnuSettingsLinearization.Checked = myProbe.GetLinearityCorrection()
+        MnuSettingsTemperature.Checked = myProbe.GetTemperatureCorrection()
+        SendSettings()
+        ShowStatus()
+        maxReset = True
     End Sub
 
+    ''' <summary>
+    ''' Shows the reading less the zero offset of its range and the relative value, in the unit and
+    ''' with the resolution of the range, or that it is beyond the range.
+    ''' </summary>
     Private Sub TimerDisplay_Tick(sender As Object, e As EventArgs) Handles TimerDisplay.Tick
         Dim field As Double = myProbe.FluxDensity()
-        LabelDisplay.Text = (field * UnitFactor()).ToString("0.000000") & " " & unitLabels(My.Settings.Unit)
+        Dim range As Integer = CurrentRange(field)
+        ' Four digits of the range's full scale: 1 mT shows 0.001000 T, 2 T shows 2.000 T. The
+        ' logarithm is rounded first, as 0.01 in a Single is a little less than 0.01.
+        Dim format As String = "F" & Math.Max(0, 3 - CInt(Math.Floor(Math.Round(Math.Log10(ranges(range) * UnitFactor()), 6))))
+        Dim value As Double = (field - offsets(range) - If(My.Settings.RelativeEnabled, My.Settings.RelativeValue, 0)) * UnitFactor()
+        StatusLabelZero.Visible = offsets(range) <> 0
+        If Math.Abs(field) > ranges(range) Then
+            LabelDisplay.Text = FormText.Overrange
+        Else
+            LabelDisplay.Text = value.ToString(format) & " " & unitLabels(My.Settings.Unit)
+            If maxReset Then
+                maxValue = value
+                minValue = value
+                maxReset = False
+            End If
+            maxValue = Math.Max(maxValue, value)
+            minValue = Math.Min(minValue, value)
+            LabelAbsoluteValue.Text = Math.Max(Math.Abs(maxValue), Math.Abs(minValue)).ToString(format)
+            LabelMaxValue.Text = maxValue.ToString(format)
+            LabelMinValue.Text = minValue.ToString(format)
+            LabelMaxMinValue.Text = (maxValue - minValue).ToString(format)
+            Dim outside As Boolean = value < My.Settings.LimitLow * UnitFactor() OrElse value > My.Settings.LimitHigh * UnitFactor()
+            LabelDisplay.ForeColor = If(My.Settings.LimitEnabled AndAlso outside, Color.Red, foreColors(My.Settings.DisplayColor))
+        End If
         Dim temperature As Double = myProbe.Temperature()
         StatusLabelTemperature.Visible = Not Double.IsNaN(temperature)
         StatusLabelTemperature.Text = temperature.ToString("0.0") & " °C"
@@ -109,6 +177,145 @@ Partial Public Class FrmMain
     Private Sub MnuUnit_Click(sender As Object, e As EventArgs) Handles MnuUnitTesla.Click, MnuUnitGauss.Click, MnuUnitAmperePerMeter.Click, MnuUnitAmperePerCentimeter.Click, MnuUnitOersted.Click
         My.Settings.Unit = CByte(MnuUnit.DropDownItems.IndexOf(sender))
         CheckItem(MnuUnit, My.Settings.Unit)
+        maxReset = True
+    End Sub
+
+    ''' <summary>
+    ''' The chosen range, or with Auto the smallest that holds the field, else the largest.
+    ''' </summary>
+    Private Function CurrentRange(field As Double) As Integer
+        If My.Settings.Range >= 0 Then Return My.Settings.Range
+        For i As Integer = 0 To ranges.Length - 1
+            If Math.Abs(field) <= ranges(i) Then Return i
+        Next
+        Return ranges.Length - 1
+    End Function
+
+    Private Sub MnuRange_Click(sender As Object, e As EventArgs) Handles MenuRangeAuto.Click
+        Dim item As ToolStripMenuItem = DirectCast(sender, ToolStripMenuItem)
+        My.Settings.Range = If(item Is MenuRangeAuto, -1, CInt(item.Tag))
+        My.Settings.RangeText = item.Text
+        My.Settings.RangeMaxTesla = If(item Is MenuRangeAuto, 0, ranges(My.Settings.Range))
+        CheckItem(MnuRange, MnuRange.DropDownItems.IndexOf(item))
+    End Sub
+
+#End Region
+
+#Region "Settings"
+
+    ''' <summary>
+    ''' The current reading becomes the zero offset of its range.
+    ''' </summary>
+    Private Sub MnuSettingsZero_Click(sender As Object, e As EventArgs) Handles MnuSettingsZero.Click
+        Dim field As Double = myProbe.FluxDensity()
+        offsets(CurrentRange(field)) = CSng(field)
+    End Sub
+
+    Private Sub MnuSettingsMax_Click(sender As Object, e As EventArgs) Handles MnuSettingsMax.Click
+        My.Settings.MaxEnabled = MnuSettingsMax.Checked
+        ShowMax(My.Settings.MaxEnabled)
+    End Sub
+
+    ''' <summary>
+    ''' Shows or hides the Max. Hold panel, row 1 of TableLayoutPanel1, and sizes the window as
+    ''' ShowList does for row 2.
+    ''' </summary>
+    Private Sub ShowMax(isVisible As Boolean)
+        PanelMax.Visible = isVisible
+        MnuSettingsMax.Checked = isVisible
+        TableLayoutPanel1.RowStyles(1).Height = If(isVisible, 50, 0)
+        Height = 230 + CInt(TableLayoutPanel1.RowStyles(1).Height + TableLayoutPanel1.RowStyles(2).Height)
+    End Sub
+
+    Private Sub ButtonReset_Click(sender As Object, e As EventArgs) Handles ButtonReset.Click
+        maxReset = True
+    End Sub
+
+    ''' <summary>
+    ''' The relative value is kept in tesla and shown in the dialog in the current unit.
+    ''' </summary>
+    Private Sub MnuSettingsRelative_Click(sender As Object, e As EventArgs) Handles MnuSettingsRelative.Click
+        Using dlg As New DlgRelative
+            dlg.CheckRelative.Checked = My.Settings.RelativeEnabled
+            dlg.TextRelative.Text = CSng(My.Settings.RelativeValue * UnitFactor()).ToString
+            dlg.LabelUnit.Text = unitLabels(My.Settings.Unit)
+            If dlg.ShowDialog(Me) = DialogResult.OK Then
+                My.Settings.RelativeEnabled = dlg.CheckRelative.Checked
+                My.Settings.RelativeValue = CSng(CDbl(dlg.TextRelative.Text) / UnitFactor())
+                ShowStatus()
+                maxReset = True
+            End If
+        End Using
+    End Sub
+
+    Private Sub MnuSettingsFilter_Click(sender As Object, e As EventArgs) Handles MnuSettingsFilter.Click
+        Using dlg As New DlgFilter
+            dlg.CheckFilter.Checked = My.Settings.FilterEnabled
+            dlg.NumericUpDownFilter.Value = My.Settings.FilterPoints
+            If dlg.ShowDialog(Me) = DialogResult.OK Then
+                My.Settings.FilterEnabled = dlg.CheckFilter.Checked
+                My.Settings.FilterPoints = CByte(dlg.NumericUpDownFilter.Value)
+                SendSettings()
+                ShowStatus()
+            End If
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' The items from MnuSpeed4 to MnuSpeed500 send the rate codes 15 down to 1.
+    ''' </summary>
+    Private Sub MnuSpeed_Click(sender As Object, e As EventArgs) Handles MnuSpeed4.Click, MnuSpeed6.Click, MnuSpeed8.Click, MnuSpeed10.Click, MnuSpeed12.Click, MnuSpeed16a.Click, MnuSpeed16b.Click, MnuSpeed19.Click, MnuSpeed33.Click, MnuSpeed39.Click, MnuSpeed50.Click, MnuSpeed62.Click, MnuSpeed125.Click, MnuSpeed250.Click, MnuSpeed500.Click
+        My.Settings.Speed = CByte(15 - MnuSettingsSampling.DropDownItems.IndexOf(sender))
+        CheckItem(MnuSettingsSampling, 15 - My.Settings.Speed)
+        SendSettings()
+    End Sub
+
+    ''' <summary>
+    ''' Sends the kept filter and sampling frequency to the probe.
+    ''' </summary>
+    Private Sub SendSettings()
+        If demo Then Return
+        myProbe.SetFilter(My.Settings.FilterEnabled, My.Settings.FilterPoints)
+        myProbe.SetSpeed(My.Settings.Speed)
+    End Sub
+
+    Private Sub MnuSettingsLinearization_Click(sender As Object, e As EventArgs) Handles MnuSettingsLinearization.Click
+        myProbe.SetLinearityCorrection(MnuSettingsLinearization.Checked)
+        ShowStatus()
+    End Sub
+
+    Private Sub MnuSettingsTemperature_Click(sender As Object, e As EventArgs) Handles MnuSettingsTemperature.Click
+        myProbe.SetTemperatureCorrection(MnuSettingsTemperature.Checked)
+        ShowStatus()
+    End Sub
+
+    Private Sub MnuDisplay_Click(sender As Object, e As EventArgs) Handles MnuDisplayColorSystem.Click, MnuDisplayBlackOnWhite.Click, MnuDisplayWhiteOnBlue.Click, MnuDisplayBlackOnYellow.Click
+        My.Settings.DisplayColor = CByte(MnuOptionsDisplay.DropDownItems.IndexOf(sender))
+        ShowColors()
+    End Sub
+
+    Private Sub ShowColors()
+        LabelDisplay.BackColor = backColors(My.Settings.DisplayColor)
+        LabelDisplay.ForeColor = foreColors(My.Settings.DisplayColor)
+        CheckItem(MnuOptionsDisplay, My.Settings.DisplayColor)
+    End Sub
+
+    ''' <summary>
+    ''' Asks for the limits in the shown unit and marks readings outside them, or, checked again,
+    ''' stops marking. The limits are kept in tesla.
+    ''' </summary>
+    Private Sub MnuOptionsLimit_Click(sender As Object, e As EventArgs) Handles MnuOptionsLimit.Click
+        If Not My.Settings.LimitEnabled Then
+            Dim unit As String = " [" & unitLabels(My.Settings.Unit) & "]:"
+            Dim low As String = InputBox(FormText.LimitLow & unit, MnuOptionsLimit.Text, CSng(My.Settings.LimitLow * UnitFactor()).ToString)
+            If Not IsNumeric(low) Then Exit Sub
+            Dim high As String = InputBox(FormText.LimitHigh & unit, MnuOptionsLimit.Text, CSng(My.Settings.LimitHigh * UnitFactor()).ToString)
+            If Not IsNumeric(high) Then Exit Sub
+            My.Settings.LimitLow = CSng(CDbl(low) / UnitFactor())
+            My.Settings.LimitHigh = CSng(CDbl(high) / UnitFactor())
+        End If
+        My.Settings.LimitEnabled = Not My.Settings.LimitEnabled
+        MnuOptionsLimit.Checked = My.Settings.LimitEnabled
     End Sub
 
 #End Region
@@ -160,7 +367,6 @@ Partial Public Class FrmMain
     Private Sub ShowStatus()
         StatusLabelRelative.Visible = My.Settings.RelativeEnabled
         StatusLabelFilter.Visible = My.Settings.FilterEnabled
-        StatusLabelZero.Visible = False
         StatusLabelLog.Visible = logStream IsNot Nothing
         StatusLabelLin.Visible = MnuSettingsLinearization.Checked
         StatusLabelTemp.Visible = MnuSettingsTemperature.Checked

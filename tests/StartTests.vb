@@ -10,12 +10,14 @@ Public Class StartTests
     Public Sub StartAppliesSavedChoicesAndNamesTheProbe()
         Settings.Language = "de-DE"
         Settings.Unit = 1
+        Settings.Range = 3
         SetField("0.5")
         Dim main As FrmMain = Start()
         Assert.Equal("Datei", main.MnuFile.Text)
         Assert.True(main.MnuLanguageGerman.Checked)
         Assert.True(main.MnuUnitGauss.Checked)
-        Assert.Equal("5000 G", main.LabelDisplay.Text.Replace(".000000", ""))
+        Assert.True(DirectCast(main.MnuRange.DropDownItems(5), ToolStripMenuItem).Checked)
+        Assert.Equal("5000 G", main.LabelDisplay.Text)
         Assert.Equal("HU-ST1-184605 1001", main.DropDownButtonProbes.Text)
     End Sub
 
@@ -28,11 +30,17 @@ Public Class StartTests
         Assert.Equal(Resources.FormStrings.Demo, main.DropDownButtonProbes.Text)
         Assert.Equal(Resources.FormStrings.Demo, main.LabelDisplay.Text)
         Assert.False(main.TimerDisplay.Enabled)
+        Assert.False(main.MnuSettingsZero.Enabled)
+        main.MnuSpeed50.PerformClick()
+        Answer(Of DlgFilter)(Sub(dlg) dlg.ButtonOK.PerformClick())
+        main.MnuSettingsFilter.PerformClick()
+        Assert.Equal(5, CInt(Settings.Speed))
     End Sub
 
     <Fact>
     Public Sub DisplayFollowsTheProbe()
         Settings.FilterEnabled = True
+        Settings.Range = -1
         SetField("0.25;30.5")
         Dim main As FrmMain = Start()
         Assert.Equal(0.25, Val(main.LabelDisplay.Text))
@@ -71,7 +79,14 @@ Public Class StartTests
         Assert.Equal("Fichier", main.MnuFile.Text)
         Assert.Equal("Capturer", main.ButtonCapture.Text)
         Assert.Equal("Démarrer la minuterie", main.ButtonOptionsTimerStart.Text)
-        Assert.Equal("Annuler", Resources.FormStrings.ButtonCancel)
+        Dim dialogTexts As String = ""
+        Answer(Of DlgFilter)(
+            Sub(dlg)
+                dialogTexts = dlg.Text & "|" & dlg.ButtonCancel.Text
+                dlg.ButtonCancel.PerformClick()
+            End Sub)
+        main.MnuSettingsFilter.PerformClick()
+        Assert.Equal("Filtre|Annuler", dialogTexts)
     End Sub
 
     <Fact>

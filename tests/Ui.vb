@@ -73,6 +73,20 @@ Public MustInherit Class Ui
         timer.Start()
     End Sub
 
+    ''' <summary>
+    ''' What the stand-in probe was told, from its memory.
+    ''' </summary>
+    Protected Shared Function ProbeMemory(probe As UsbLibrary.UsbDevice, name As String) As Object
+        Return GetType(UsbLibrary.UsbDevice).GetField(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(probe)
+    End Function
+
+    ''' <summary>
+    ''' A control of the window by name, for those the designer made Private.
+    ''' </summary>
+    Protected Shared Function Find(window As Form, name As String) As Control
+        Return window.Controls.Find(name, True).Single()
+    End Function
+
     Public Sub Dispose() Implements IDisposable.Dispose
         For Each window As Form In Application.OpenForms.OfType(Of Form)().ToArray()
             window.Close()

@@ -66,6 +66,18 @@ Namespace My.Resources
             End Get
         End Property
 
+        Friend ReadOnly Property LimitHigh() As String
+            Get
+                Return ResourceManager.GetString("LimitHigh", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property LimitLow() As String
+            Get
+                Return ResourceManager.GetString("LimitLow", resourceCulture)
+            End Get
+        End Property
+
         Friend ReadOnly Property MnuServiceName() As String
             Get
                 Return ResourceManager.GetString("MnuServiceName", resourceCulture)
@@ -87,6 +99,12 @@ Namespace My.Resources
         Friend ReadOnly Property MnuSettingsRelative() As String
             Get
                 Return ResourceManager.GetString("MnuSettingsRelative", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property Overrange() As String
+            Get
+                Return ResourceManager.GetString("Overrange", resourceCulture)
             End Get
         End Property
 
