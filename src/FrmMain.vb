@@ -76,6 +76,9 @@ Partial Public Class FrmMain
         CheckItem(MnuSettingsSampling, 15 - My.Settings.Speed)
         ShowColors()
         ShowMax(My.Settings.MaxEnabled)
+        ShowList(My.Settings.ListVisible)
+        TimerList.Interval = My.Settings.TimerInterval
+        RunTimer(False)
         MnuOptionsLimit.Checked = My.Settings.LimitEnabled
         ' What only a probe can do is off in demo.
         MnuSettingsZero.Enabled = Not demo
@@ -92,6 +95,10 @@ Partial Public Class FrmMain
     Private Sub MnuFileExit_Click(sender As Object, e As EventArgs) Handles MnuFileExit.Click
         ' Closing the main window ends the program; My.Application saves the settings then.
         Close()
+    End Sub
+
+    Private Sub FrmMain_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+        StopLog()
     End Sub
 
 #End Region
@@ -152,6 +159,16 @@ Partial Public Class FrmMain
             LabelMaxMinValue.Text = (maxValue - minValue).ToString(format)
             Dim outside As Boolean = value < My.Settings.LimitLow * UnitFactor() OrElse value > My.Settings.LimitHigh * UnitFactor()
             LabelDisplay.ForeColor = If(My.Settings.LimitEnabled AndAlso outside, Color.Red, foreColors(My.Settings.DisplayColor))
+            If logStream IsNot Nothing Then
+                ' Each line of the log is the mean of Settings.LogMax readings.
+                logReading += value
+                logCounter += 1
+                If logCounter >= My.Settings.LogMax Then
+                    logStream.WriteLine(Now.ToString("yyyy-MM-dd HH:mm:ss") & vbTab & (logReading / logCounter).ToString(format) & " " & unitLabels(My.Settings.Unit))
+                    logReading = 0
+                    logCounter = 0
+                End If
+            End If
         End If
         Dim temperature As Double = myProbe.Temperature()
         StatusLabelTemperature.Visible = Not Double.IsNaN(temperature)
@@ -320,11 +337,140 @@ Partial Public Class FrmMain
 
 #End Region
 
+#Region "List, timer and log"
+
+    Private Sub MnuEditShowList_Click(sender As Object, e As EventArgs) Handles MnuEditShowList.Click, ButtonEditShowList.Click
+        My.Settings.ListVisible = Not My.Settings.ListVisible
+        ShowList(My.Settings.ListVisible)
+    End Sub
+
+    ''' <summary>
+    ''' Adds the reading, as the display shows it, to the list; TimerList does it every interval.
+    ''' </summary>
+    Private Sub ButtonCapture_Click(sender As Object, e As EventArgs) Handles ButtonCapture.Click, TimerList.Tick
+        TextBox1.AppendText(LabelDisplay.Text & vbCrLf)
+    End Sub
+
+    Private Sub MnuFileNewList_Click(sender As Object, e As EventArgs) Handles MnuFileNewList.Click, ButtonFileNewList.Click
+        TextBox1.Clear()
+    End Sub
+
+    Private Sub MnuFileOpenList_Click(sender As Object, e As EventArgs) Handles MnuFileOpenList.Click, ButtonFileOpenList.Click
+        OpenFileDialog1.Filter = "Text Files (*.txt)|*.txt"
+        OpenFileDialog1.FileName = ""
+        If OpenFileDialog1.ShowDialog(Me) = DialogResult.OK Then
+            TextBox1.Text = File.ReadAllText(OpenFileDialog1.FileName)
+            My.Settings.ListVisible = True
+            ShowList(True)
+        End If
+    End Sub
+
+    Private Sub MnuFileSaveList_Click(sender As Object, e As EventArgs) Handles MnuFileSaveList.Click, ButtonFileSaveList.Click
+        SaveFileDialog1.Filter = "Text Files (*.txt)|*.txt"
+        SaveFileDialog1.FileName = ""
+        If SaveFileDialog1.ShowDialog(Me) = DialogResult.OK Then
+            File.WriteAllText(SaveFileDialog1.FileName, TextBox1.Text)
+        End If
+    End Sub
+
+    Private Sub MnuEditCut_Click(sender As Object, e As EventArgs) Handles MnuEditCut.Click, ButtonEditCut.Click
+        TextBox1.Cut()
+    End Sub
+
+    Private Sub MnuEditCopy_Click(sender As Object, e As EventArgs) Handles MnuEditCopy.Click, ButtonEditCopy.Click
+        TextBox1.Copy()
+    End Sub
+
+    Private Sub MnuEditPaste_Click(sender As Object, e As EventArgs) Handles MnuEditPaste.Click, ButtonEditPaste.Click
+        TextBox1.Paste()
+    End Sub
+
+    Private Sub MnuEditSelectAll_Click(sender As Object, e As EventArgs) Handles MnuEditSelectAll.Click
+        TextBox1.SelectAll()
+    End Sub
+
+    Private Sub MnuOptionsTimer_Click(sender As Object, e As EventArgs) Handles MnuOptionsTimer.Click, ButtonOptionsTimer.Click
+        Dim interval As ULong = AskNumber(FormText.TimerInterval, MnuOptionsTimer.Text, My.Settings.TimerInterval, UShort.MaxValue)
+        If interval = 0 Then Exit Sub
+        My.Settings.TimerInterval = CUShort(interval)
+        TimerList.Interval = My.Settings.TimerInterval
+    End Sub
+
+    Private Sub MnuOptionsTimerStart_Click(sender As Object, e As EventArgs) Handles MnuOptionsTimerStart.Click, ButtonOptionsTimerStart.Click
+        My.Settings.ListVisible = True
+        ShowList(True)
+        RunTimer(True)
+    End Sub
+
+    Private Sub MnuOptionsTimerStop_Click(sender As Object, e As EventArgs) Handles MnuOptionsTimerStop.Click, ButtonOptionsTimerPause.Click, ButtonOptionsTimerStop.Click
+        RunTimer(False)
+    End Sub
+
+    ''' <summary>
+    ''' Starts or ends the timed capture. While it runs, Pause stands in the place of Start.
+    ''' </summary>
+    Private Sub RunTimer(running As Boolean)
+        TimerList.Enabled = running
+        ButtonOptionsTimerStart.Visible = Not running
+        ButtonOptionsTimerPause.Visible = running
+        ButtonOptionsTimerStop.Enabled = running
+        MnuOptionsTimerStart.Enabled = Not running
+        MnuOptionsTimerStop.Enabled = running
+    End Sub
+
+    ''' <summary>
+    ''' Starts logging into a file the user chooses, or, checked again, stops it.
+    ''' </summary>
+    Private Sub MnuFileLog_Click(sender As Object, e As EventArgs) Handles MnuFileLog.Click
+        If logStream Is Nothing Then
+            SaveFileDialog1.Filter = "Text Files (*.txt)|*.txt"
+            SaveFileDialog1.FileName = ""
+            If SaveFileDialog1.ShowDialog(Me) <> DialogResult.OK Then Exit Sub
+            logStream = New StreamWriter(SaveFileDialog1.FileName)
+            logReading = 0
+            logCounter = 0
+        Else
+            StopLog()
+        End If
+        MnuFileLog.Checked = logStream IsNot Nothing
+        ShowStatus()
+    End Sub
+
+    ''' <summary>
+    ''' Closes the log file, which writes out what is buffered.
+    ''' </summary>
+    Private Sub StopLog()
+        If logStream Is Nothing Then Return
+        logStream.Close()
+        logStream = Nothing
+    End Sub
+
+    Private Sub MnuOptionsLog_Click(sender As Object, e As EventArgs) Handles MnuOptionsLog.Click
+        Dim count As ULong = AskNumber(FormText.LogMax, MnuOptionsLog.Text, My.Settings.LogMax, ULong.MaxValue)
+        If count > 0 Then My.Settings.LogMax = count
+    End Sub
+
+    ''' <summary>
+    ''' Asks for a whole number from 1 to max. Gives 0 when the user cancels or the answer is
+    ''' refused.
+    ''' </summary>
+    Private Function AskNumber(prompt As String, title As String, value As ULong, max As ULong) As ULong
+        Dim answer As String = InputBox(prompt, title, value.ToString)
+        Dim number As ULong
+        If answer = "" Then Return 0
+        If ULong.TryParse(answer, number) AndAlso number >= 1 AndAlso number <= max Then Return number
+        MsgBox(FormText.InvalidInput, MsgBoxStyle.Exclamation, title)
+        Return 0
+    End Function
+
+#End Region
+
 #Region "Texts and checks"
 
     Private Sub MnuLanguage_Click(sender As Object, e As EventArgs) Handles MnuLanguageGerman.Click, MnuLanguageEnglish.Click, MnuLanguageFrench.Click
         My.Settings.Language = languages(MnuOptionsLanguage.DropDownItems.IndexOf(sender))
         ShowTexts()
+        ShowStatus()
     End Sub
 
     ''' <summary>
@@ -368,6 +514,7 @@ Partial Public Class FrmMain
         StatusLabelRelative.Visible = My.Settings.RelativeEnabled
         StatusLabelFilter.Visible = My.Settings.FilterEnabled
         StatusLabelLog.Visible = logStream IsNot Nothing
+        If logStream IsNot Nothing Then StatusLabelLog.Text = FormText.StatusLabelLog & ": " & DirectCast(logStream.BaseStream, FileStream).Name
         StatusLabelLin.Visible = MnuSettingsLinearization.Checked
         StatusLabelTemp.Visible = MnuSettingsTemperature.Checked
     End Sub

@@ -183,13 +183,8 @@ Public Class SettingsTests
         Settings.Unit = 1
         SetField("0.02")
         Dim main As FrmMain = Start()
-        For Each limit As String In {"-100", "100"}
-            Answer(Of Form)(
-                Sub(box)
-                    box.Controls.OfType(Of TextBox)().Single().Text = limit
-                    DirectCast(box.AcceptButton, Button).PerformClick()
-                End Sub)
-        Next
+        AnswerInputBox("-100")
+        AnswerInputBox("100")
         main.MnuOptionsLimit.PerformClick()
         Assert.True(Settings.LimitEnabled)
         Assert.Equal(-0.01, Settings.LimitLow, 6)

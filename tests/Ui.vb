@@ -58,6 +58,8 @@ Public MustInherit Class Ui
         Return main.LabelDisplay.Text
     End Function
 
+    Private Shared ReadOnly answered As New List(Of Form)
+
     ''' <summary>
     ''' Lets answer handle the next modal window of type T that shows.
     ''' </summary>
@@ -65,12 +67,36 @@ Public MustInherit Class Ui
         Dim timer As New Timer With {.Interval = 20}
         AddHandler timer.Tick,
             Sub()
-                Dim window As T = Application.OpenForms.OfType(Of T)().LastOrDefault(Function(f) f.Modal AndAlso f.Visible)
+                Dim window As T = Application.OpenForms.OfType(Of T)().LastOrDefault(Function(f) f.Modal AndAlso f.Visible AndAlso Not answered.Contains(f))
                 If window Is Nothing Then Return
                 timer.Dispose()
+                answered.Add(window)
                 answer(window)
             End Sub
         timer.Start()
+    End Sub
+
+    ''' <summary>
+    ''' Types text into the next InputBox and clicks its OK.
+    ''' </summary>
+    Protected Shared Sub AnswerInputBox(text As String)
+        Answer(Of Form)(
+            Sub(box)
+                box.Controls.OfType(Of TextBox)().Single().Text = text
+                DirectCast(box.AcceptButton, Button).PerformClick()
+            End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' Types path as the file name into the next file dialog and clicks its Open or Save.
+    ''' </summary>
+    Protected Shared Sub AnswerFileDialog(path As String)
+        Answer(Of Form)(
+            Sub(window)
+                Dim controls As IEnumerable(Of Control) = window.Controls.Cast(Of Control)()
+                controls.OfType(Of ComboBox)().Single(Function(box) box.GetType() Is GetType(ComboBox) AndAlso box.DropDownStyle = ComboBoxStyle.DropDown).Text = path
+                controls.OfType(Of Button)().Single(Function(button) button.Text = "Open" OrElse button.Text = "Save").PerformClick()
+            End Sub)
     End Sub
 
     ''' <summary>

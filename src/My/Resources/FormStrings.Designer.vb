@@ -66,6 +66,12 @@ Namespace My.Resources
             End Get
         End Property
 
+        Friend ReadOnly Property InvalidInput() As String
+            Get
+                Return ResourceManager.GetString("InvalidInput", resourceCulture)
+            End Get
+        End Property
+
         Friend ReadOnly Property LimitHigh() As String
             Get
                 Return ResourceManager.GetString("LimitHigh", resourceCulture)
@@ -75,6 +81,12 @@ Namespace My.Resources
         Friend ReadOnly Property LimitLow() As String
             Get
                 Return ResourceManager.GetString("LimitLow", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property LogMax() As String
+            Get
+                Return ResourceManager.GetString("LogMax", resourceCulture)
             End Get
         End Property
 
@@ -153,6 +165,18 @@ Namespace My.Resources
         Friend ReadOnly Property RelativeValue() As String
             Get
                 Return ResourceManager.GetString("RelativeValue", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property StatusLabelLog() As String
+            Get
+                Return ResourceManager.GetString("StatusLabelLog", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property TimerInterval() As String
+            Get
+                Return ResourceManager.GetString("TimerInterval", resourceCulture)
             End Get
         End Property
     End Module
