@@ -347,7 +347,7 @@ Public Class DlgLinearization
 
         Dim s(2 * degre) As Double ' Sigma x^k (k<=2n)
         Dim t(degre) As Double     ' Sigma y*x^k (k<=n)
-        Dim n As Integer = x.Length - 1
+        Dim n As Integer = x.Length
         Dim a(,) As Double
         ' matrix for gauss elimination
         Dim i As Integer
@@ -359,14 +359,14 @@ Public Class DlgLinearization
         For i = 0 To 2 * degre
             s(i) = 0
             For j = 1 To n
-                s(i) = s(i) + (x(j)) ^ i
+                s(i) = s(i) + (x(j - 1)) ^ i
             Next j
         Next i
 
         For i = 0 To degre
             t(i) = 0#
             For j = 1 To n
-                t(i) = t(i) + y(j) * (x(j)) ^ i
+                t(i) = t(i) + y(j - 1) * (x(j - 1)) ^ i
             Next j
         Next i
 

@@ -84,6 +84,8 @@ Partial Public Class FrmMain
         MnuSettingsZero.Enabled = Not demo
         MnuSettingsLinearization.Enabled = Not demo
         MnuSettingsTemperature.Enabled = Not demo
+        MnuService.Enabled = Not demo
+        MnuService.Visible = My.Settings.Service
         ranges = New Single() {}
         If Not demo Then ComboBoxSerNo.SelectedIndex = 0
         ShowStatus()
@@ -462,6 +464,81 @@ Partial Public Class FrmMain
         MsgBox(FormText.InvalidInput, MsgBoxStyle.Exclamation, title)
         Return 0
     End Function
+
+#End Region
+
+#Region "Help and service"
+
+    Private Sub MnuHelpContent_Click(sender As Object, e As EventArgs) Handles MnuHelpContent.Click, ButtonHelp.Click
+        Help.ShowHelp(Me, HelpFile, HelpNavigator.TableOfContents)
+    End Sub
+
+    Private Sub MnuHelpIndex_Click(sender As Object, e As EventArgs) Handles MnuHelpIndex.Click
+        Help.ShowHelp(Me, HelpFile, HelpNavigator.Index)
+    End Sub
+
+    Private Sub MnuHelpSearch_Click(sender As Object, e As EventArgs) Handles MnuHelpSearch.Click
+        Help.ShowHelp(Me, HelpFile, HelpNavigator.Find, "")
+    End Sub
+
+    Private Sub MnuHelpAbout_Click(sender As Object, e As EventArgs) Handles MnuHelpAbout.Click
+        With My.Application.Info
+            MsgBox(.Title & vbCrLf & "Version " & .Version.ToString & vbCrLf & .Copyright, MsgBoxStyle.Information, MnuHelpAbout.Text)
+        End With
+    End Sub
+
+    Private Sub MnuHelpProbe_Click(sender As Object, e As EventArgs) Handles MnuHelpProbe.Click
+        If demo Then
+            MsgBox(FormText.Demo, MsgBoxStyle.Information, MnuHelpProbe.Text)
+            Return
+        End If
+        MsgBox(FormText.ProbeSerialNo & ": " & myProbe.GetSerialNumber() & vbCrLf &
+               FormText.MnuServiceName & ": " & myProbe.GetName() & vbCrLf &
+               FormText.ProbeSensitivity & ": " & myProbe.GetSensitivity() & " T/V" & vbCrLf &
+               FormText.ProbeResolution & ": " & myProbe.GetResolution() & " T" & vbCrLf &
+               FormText.ProbeCalibrated & ": " & myProbe.GetCalibrated() & " T" & vbCrLf &
+               FormText.ProbeMax & ": " & myProbe.GetMaximumReading() & " T" &
+               If(myProbe.GetNtc(), vbCrLf & FormText.MnuServiceNtc, ""), MsgBoxStyle.Information, MnuHelpProbe.Text)
+    End Sub
+
+    ''' <summary>
+    ''' Fills DlgService from the probe; OK writes the data back to it. Numbers take a decimal
+    ''' comma or point, as the dialog lets both through.
+    ''' </summary>
+    Private Sub MnuServiceDevice_Click(sender As Object, e As EventArgs) Handles MnuServiceDevice.Click, MnuServiceSerialNo.Click, MnuServiceName.Click, MnuServiceSensitivity.Click, MnuServiceResolution.Click, MnuServiceCalibrated.Click, MnuServiceMaximumReading.Click, MnuServiceNtc.Click
+        Using dlg As New DlgService
+            dlg.TextSerial.Text = myProbe.GetSerialNumber().ToString
+            dlg.ComboName.Text = myProbe.GetName()
+            dlg.ComboSensitivity.Text = myProbe.GetSensitivity().ToString
+            dlg.ComboResolution.Text = myProbe.GetResolution().ToString
+            dlg.ComboCalibrated.Text = myProbe.GetCalibrated().ToString
+            dlg.ComboMaximum.Text = myProbe.GetMaximumReading().ToString
+            dlg.CheckNtc.Checked = myProbe.GetNtc()
+            If dlg.ShowDialog(Me) = DialogResult.OK Then
+                myProbe.SetSerialNumber(CInt(Val(dlg.TextSerial.Text)))
+                myProbe.SetName(dlg.ComboName.Text)
+                myProbe.SetSensitivity(Val(dlg.ComboSensitivity.Text.Replace(",", ".")))
+                myProbe.SetResolution(Val(dlg.ComboResolution.Text.Replace(",", ".")))
+                myProbe.SetCalibrated(Val(dlg.ComboCalibrated.Text.Replace(",", ".")))
+                myProbe.SetMaximumReading(Val(dlg.ComboMaximum.Text.Replace(",", ".")))
+                myProbe.SetNtc(dlg.CheckNtc.Checked)
+                ComboBoxSerNo.Items(ComboBoxSerNo.SelectedIndex) = myProbe.GetSerialNumber()
+                DropDownButtonProbes.Text = myProbe.GetName() & " " & myProbe.GetSerialNumber()
+            End If
+        End Using
+    End Sub
+
+    Private Sub MnuServiceTemperature_Click(sender As Object, e As EventArgs) Handles MnuServiceTemperature.Click
+        Using dlg As New DlgTemperature With {.myProbe = myProbe}
+            dlg.ShowDialog(Me)
+        End Using
+    End Sub
+
+    Private Sub MnuServiceLinearization_Click(sender As Object, e As EventArgs) Handles MnuServiceLinearization.Click
+        Using dlg As New DlgLinearization With {.myProbe = myProbe}
+            dlg.ShowDialog(Me)
+        End Using
+    End Sub
 
 #End Region
 

@@ -10,16 +10,16 @@ Module HelpSupport
     ''' </summary>
     Friend ReadOnly HelpFile As String = Path.Combine(Application.StartupPath, "Teslameter.chm")
 
-    Friend ReadOnly HelpProvider As New HelpProvider With {.HelpNamespace = HelpFile}
+    Friend ReadOnly DialogHelp As New HelpProvider With {.HelpNamespace = HelpFile}
 
     ''' <summary>
     ''' Lets F1 on the form open the help file at the page topic. helpContext is the page's number
     ''' in the help project; the viewer is opened by the page's name.
     ''' </summary>
     Friend Sub GetHelp(form As Form, helpContext As Integer, topic As String)
-        HelpProvider.SetHelpNavigator(form, HelpNavigator.Topic)
-        HelpProvider.SetHelpKeyword(form, topic)
-        HelpProvider.SetShowHelp(form, True)
+        DialogHelp.SetHelpNavigator(form, HelpNavigator.Topic)
+        DialogHelp.SetHelpKeyword(form, topic)
+        DialogHelp.SetShowHelp(form, True)
     End Sub
 
 End Module

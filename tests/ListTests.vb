@@ -71,12 +71,14 @@ Public Class ListTests
     <Fact>
     Public Sub IntervalOutOfRangeIsRefused()
         Dim main As FrmMain = Start()
+        Dim messages As New List(Of String)
         For Each text As String In {"0", "65536", "1.5", "x"}
             AnswerInputBox(text)
-            Answer(Of Form)(Sub(box) box.DialogResult = DialogResult.OK)
+            AnswerMessageBox(messages)
             main.MnuOptionsTimer.PerformClick()
         Next
         Assert.Equal(1000, CInt(Settings.TimerInterval))
+        Assert.Equal(Enumerable.Repeat(Resources.FormStrings.InvalidInput, 4), messages)
         AnswerInputBox("65535")
         main.MnuOptionsTimer.PerformClick()
         Assert.Equal(65535, main.TimerList.Interval)

@@ -19,6 +19,7 @@ Public Class StartTests
         Assert.True(DirectCast(main.MnuRange.DropDownItems(5), ToolStripMenuItem).Checked)
         Assert.Equal("5000 G", main.LabelDisplay.Text)
         Assert.Equal("HU-ST1-184605 1001", main.DropDownButtonProbes.Text)
+        Assert.False(main.MnuService.Visible)
     End Sub
 
     <Fact>

@@ -107,11 +107,26 @@ Public MustInherit Class Ui
     End Function
 
     ''' <summary>
+    ''' Closes the next message box, keeping its text in messages.
+    ''' </summary>
+    Protected Shared Sub AnswerMessageBox(messages As List(Of String))
+        Answer(Of Form)(
+            Sub(box)
+                messages.Add(CStr(box.GetType().GetProperty("UIAMessage", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(box)))
+                box.DialogResult = DialogResult.OK
+            End Sub)
+    End Sub
+
+    ''' <summary>
     ''' A control of the window by name, for those the designer made Private.
     ''' </summary>
     Protected Shared Function Find(window As Form, name As String) As Control
         Return window.Controls.Find(name, True).Single()
     End Function
+
+    Protected Shared Sub Click(window As Form, name As String)
+        DirectCast(Find(window, name), Button).PerformClick()
+    End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         For Each window As Form In Application.OpenForms.OfType(Of Form)().ToArray()
