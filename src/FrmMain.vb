@@ -86,10 +86,8 @@ Partial Public Class FrmMain
         MnuSettingsTemperature.Enabled = Not demo
         MnuService.Enabled = Not demo
         MnuService.Visible = My.Settings.Service
-        ranges = New Single() {}
         If Not demo Then ComboBoxSerNo.SelectedIndex = 0
         ShowStatus()
-        maxReset = True
         TimerDisplay.Interval = 250
         TimerDisplay.Enabled = Not demo
     End Sub
