@@ -79,6 +79,8 @@ Partial Public Class FrmMain
         ShowList(My.Settings.ListVisible)
         TimerList.Interval = My.Settings.TimerInterval
         RunTimer(False)
+        OpenFileDialog1.Filter = "Text Files (*.txt)|*.txt"
+        SaveFileDialog1.Filter = OpenFileDialog1.Filter
         MnuOptionsLimit.Checked = My.Settings.LimitEnabled
         ' What only a probe can do is off in demo.
         MnuSettingsZero.Enabled = Not demo
@@ -139,8 +141,9 @@ Partial Public Class FrmMain
         Dim range As Integer = CurrentRange(field)
         ' Four digits of the range's full scale: 1 mT shows 0.001000 T, 2 T shows 2.000 T. The
         ' logarithm is rounded first, as 0.01 in a Single is a little less than 0.01.
-        Dim format As String = "F" & Math.Max(0, 3 - CInt(Math.Floor(Math.Round(Math.Log10(ranges(range) * UnitFactor()), 6))))
-        Dim value As Double = (field - offsets(range) - If(My.Settings.RelativeEnabled, My.Settings.RelativeValue, 0)) * UnitFactor()
+        Dim factor As Double = UnitFactor()
+        Dim format As String = "F" & Math.Max(0, 3 - CInt(Math.Floor(Math.Round(Math.Log10(ranges(range) * factor), 6))))
+        Dim value As Double = (field - offsets(range) - If(My.Settings.RelativeEnabled, My.Settings.RelativeValue, 0)) * factor
         StatusLabelZero.Visible = offsets(range) <> 0
         If Math.Abs(field) > ranges(range) Then
             LabelDisplay.Text = FormText.Overrange
@@ -157,7 +160,7 @@ Partial Public Class FrmMain
             LabelMaxValue.Text = maxValue.ToString(format)
             LabelMinValue.Text = minValue.ToString(format)
             LabelMaxMinValue.Text = (maxValue - minValue).ToString(format)
-            Dim outside As Boolean = value < My.Settings.LimitLow * UnitFactor() OrElse value > My.Settings.LimitHigh * UnitFactor()
+            Dim outside As Boolean = value < My.Settings.LimitLow * factor OrElse value > My.Settings.LimitHigh * factor
             LabelDisplay.ForeColor = If(My.Settings.LimitEnabled AndAlso outside, Color.Red, foreColors(My.Settings.DisplayColor))
             If logStream IsNot Nothing Then
                 ' Each line of the log is the mean of Settings.LogMax readings.
@@ -356,7 +359,6 @@ Partial Public Class FrmMain
     End Sub
 
     Private Sub MnuFileOpenList_Click(sender As Object, e As EventArgs) Handles MnuFileOpenList.Click, ButtonFileOpenList.Click
-        OpenFileDialog1.Filter = "Text Files (*.txt)|*.txt"
         OpenFileDialog1.FileName = ""
         If OpenFileDialog1.ShowDialog(Me) = DialogResult.OK Then
             TextBox1.Text = File.ReadAllText(OpenFileDialog1.FileName)
@@ -366,7 +368,6 @@ Partial Public Class FrmMain
     End Sub
 
     Private Sub MnuFileSaveList_Click(sender As Object, e As EventArgs) Handles MnuFileSaveList.Click, ButtonFileSaveList.Click
-        SaveFileDialog1.Filter = "Text Files (*.txt)|*.txt"
         SaveFileDialog1.FileName = ""
         If SaveFileDialog1.ShowDialog(Me) = DialogResult.OK Then
             File.WriteAllText(SaveFileDialog1.FileName, TextBox1.Text)
@@ -423,7 +424,6 @@ Partial Public Class FrmMain
     ''' </summary>
     Private Sub MnuFileLog_Click(sender As Object, e As EventArgs) Handles MnuFileLog.Click
         If logStream Is Nothing Then
-            SaveFileDialog1.Filter = "Text Files (*.txt)|*.txt"
             SaveFileDialog1.FileName = ""
             If SaveFileDialog1.ShowDialog(Me) <> DialogResult.OK Then Exit Sub
             logStream = New StreamWriter(SaveFileDialog1.FileName)
