@@ -94,17 +94,21 @@ Public Class StartTests
     Public Sub ExitEndsTheProgramWithTheSettingsSaved()
         Dim value As Single = (Date.Now.Ticks Mod 100000) / 1000.0F
         Settings.RelativeValue = value
+        Dim maxBoxDrawn As Boolean
         Dim timer As New Timer With {.Interval = 20}
         AddHandler timer.Tick,
             Sub()
                 Dim main As FrmMain = Application.OpenForms.OfType(Of FrmMain)().FirstOrDefault()
                 If main Is Nothing OrElse main.LabelDisplay.Text = "" Then Return
                 timer.Dispose()
+                ' Mono draws a Fixed3D label's text only with compatible text rendering.
+                maxBoxDrawn = DirectCast(Find(main, "LabelMaxValue"), Label).UseCompatibleTextRendering
                 main.MnuFileExit.PerformClick()
             End Sub
         timer.Start()
-        MyProject.Application.Run(New String() {})
+        MyApplication.Main(New String() {})
         Assert.Empty(Application.OpenForms)
+        Assert.True(maxBoxDrawn)
         Settings.RelativeValue = 0
         Settings.Reload()
         Assert.Equal(value, Settings.RelativeValue)

@@ -24,5 +24,11 @@ Namespace My
         Protected Overrides Sub OnCreateMainForm()
             Me.MainForm = Global.Teslameter.FrmMain
         End Sub
+
+        ' Mono draws no text in a label with a Fixed3D border unless compatible text rendering is on.
+        Protected Overrides Function OnInitialize(commandLineArgs As Global.System.Collections.ObjectModel.ReadOnlyCollection(Of String)) As Boolean
+            Global.System.Windows.Forms.Application.SetCompatibleTextRenderingDefault(True)
+            Return MyBase.OnInitialize(commandLineArgs)
+        End Function
     End Class
 End Namespace
