@@ -90,6 +90,9 @@ Partial Public Class FrmMain
         MnuService.Visible = My.Settings.Service
         If Not demo Then ComboBoxSerNo.SelectedIndex = 0
         ShowStatus()
+        ' TimerDisplay shows the temperature and the zero once there is a reading.
+        StatusLabelTemperature.Visible = False
+        StatusLabelZero.Visible = False
         TimerDisplay.Interval = 250
         TimerDisplay.Enabled = Not demo
     End Sub
@@ -558,7 +561,7 @@ Partial Public Class FrmMain
         ShowTexts(Controls)
         If demo Then
             DropDownButtonProbes.Text = FormText.Demo
-            LabelDisplay.Text = FormText.Demo
+            LabelDisplay.Text = FormText.DemoDisplay
         End If
     End Sub
 

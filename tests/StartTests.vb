@@ -29,7 +29,13 @@ Public Class StartTests
         main.Show()
         Application.DoEvents()
         Assert.Equal(Resources.FormStrings.Demo, main.DropDownButtonProbes.Text)
-        Assert.Equal(Resources.FormStrings.Demo, main.LabelDisplay.Text)
+        Assert.False(main.StatusStrip1.Items("StatusLabelTemperature").Visible)
+        Assert.False(main.StatusStrip1.Items("StatusLabelZero").Visible)
+        For Each language As ToolStripMenuItem In {main.MnuLanguageGerman, main.MnuLanguageFrench, main.MnuLanguageEnglish}
+            language.PerformClick()
+            Assert.Equal(Resources.FormStrings.DemoDisplay, main.LabelDisplay.Text)
+            Assert.InRange(TextRenderer.MeasureText(main.LabelDisplay.Text, main.LabelDisplay.Font).Width, 1, main.LabelDisplay.ClientSize.Width)
+        Next
         Assert.False(main.TimerDisplay.Enabled)
         Assert.False(main.MnuSettingsZero.Enabled)
         main.MnuSpeed50.PerformClick()

@@ -54,6 +54,12 @@ Namespace My.Resources
             End Get
         End Property
 
+        Friend ReadOnly Property DemoDisplay() As String
+            Get
+                Return ResourceManager.GetString("DemoDisplay", resourceCulture)
+            End Get
+        End Property
+
         Friend ReadOnly Property FilterEnabled() As String
             Get
                 Return ResourceManager.GetString("FilterEnabled", resourceCulture)
