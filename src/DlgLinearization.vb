@@ -152,7 +152,12 @@ Public Class DlgLinearization
 
         Dim degree As Integer = 9
         Dim q(degree) As Double
-        Call PolynomFit(fhReading, huReading, q)
+        Try
+            Call PolynomFit(fhReading, huReading, q)
+        Catch ex As ArithmeticException
+            MsgBox(ex.Message & " (PolynomFit)")
+            Exit Sub
+        End Try
 
         TextProbe.Clear()
         Dim fResult As Double
@@ -305,12 +310,6 @@ Public Class DlgLinearization
                 Case Else : scaleFactor = 1.0
             End Select
 
-            ' Grows both arrays by one slot, starting from 0 when they are Nothing, so they always
-            ' have equal length.
-            Dim count As Integer = If(fhReading Is Nothing, 0, fhReading.Length)
-            ReDim Preserve fhReading(count)
-            ReDim Preserve huReading(count)
-
             ' Averages 20 samples of each. Val reads the leading number without regard to culture
             ' and gives 0 for text it cannot read.
             For i = 0 To 19
@@ -318,6 +317,12 @@ Public Class DlgLinearization
                 flux += Val(myFh.ReadLine)
                 hallVoltage += myProbe.FluxDensity()
             Next i
+
+            ' Grows both arrays by one slot, starting from 0 when they are Nothing, so they always
+            ' have equal length. It comes after the samples, so a failed read adds no pair.
+            Dim count As Integer = If(fhReading Is Nothing, 0, fhReading.Length)
+            ReDim Preserve fhReading(count)
+            ReDim Preserve huReading(count)
             fhReading(fhReading.Length - 1) = flux / 20.0 * scaleFactor
             huReading(huReading.Length - 1) = CSng(hallVoltage / 20.0)
 
@@ -501,8 +506,8 @@ Public Class DlgLinearization
             End If
         End If
 
-        ' q is filled from column l even when iFlag turned False on a near-singular matrix, and no
-        ' error is reported.
+        ' A matrix found singular above gives no coefficients.
+        If Not iFlag Then Throw New ArithmeticException("Singular matrix")
         For i = 1 To n
             k = index(i)
             ' Unknowns come out highest power first, so q(n - i) reverses them: q(0) is the

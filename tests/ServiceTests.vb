@@ -104,7 +104,8 @@ Public Class ServiceTests
     Public Sub LinearizationTableIsFittedWrittenAndReadBack()
         Dim main As FrmMain = Start()
         Dim path As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString() & ".txt")
-        Dim table As String = "", readBack As String = "", loaded As String = ""
+        Dim table As String = "", readBack As String = "", loaded As String = "", singular As String = ""
+        Dim messages As New List(Of String)
         Answer(Of DlgLinearization)(
             Sub(dlg)
                 ' Ten measured pairs, as many as the fit has coefficients: the probe reads the
@@ -125,9 +126,16 @@ Public Class ServiceTests
                 AnswerFileDialog(path)
                 Click(dlg, "ButtonProbeLoad")
                 loaded = Find(dlg, "TextProbe").Text
+                ' Two measured points can't fix ten coefficients: the fit says so and the table stays.
+                Find(dlg, "TextMeas").Text = "1" & vbTab & "1" & vbCrLf & "2" & vbTab & "2" & vbCrLf
+                AnswerMessageBox(messages)
+                Click(dlg, "ButtonGenerate")
+                singular = Find(dlg, "TextProbe").Text
                 Click(dlg, "ButtonClose")
             End Sub)
         main.MnuServiceLinearization.PerformClick()
+        Assert.Equal({"Singular matrix (PolynomFit)"}, messages)
+        Assert.Equal(loaded, singular)
         Assert.Equal(readBack, loaded)
         Assert.Equal(path, Settings.FileLin)
         File.Delete(path)
