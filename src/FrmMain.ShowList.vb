@@ -1,8 +1,6 @@
 Partial Public Class FrmMain
     Inherits System.Windows.Forms.Form
 
-    'Required by the Windows Form Designer
-
     ''' <summary>
     ''' Keeps list visibility, toggle checks, edit commands and window size in step from one flag.
     ''' </summary>
