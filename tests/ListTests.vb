@@ -1,7 +1,7 @@
 Imports System.IO
 
 ''' <summary>
-''' Jobs 14, 15 and 16: measurement list, timed capture and log to file.
+''' Measurement list, timed capture and log to file.
 ''' </summary>
 Public Class ListTests
     Inherits Ui

@@ -1,8 +1,7 @@
 Imports System.IO
 
 ''' <summary>
-''' Jobs 17, 19, 20 and 21: help, about, probe information, device data, temperature and
-''' linearization tables.
+''' Help, about, probe information, device data, temperature and linearization tables.
 ''' </summary>
 Public Class ServiceTests
     Inherits Ui

@@ -1,6 +1,6 @@
 ''' <summary>
-''' Jobs 4 to 12 and 18: range, max hold, zero, relative, filter, sampling frequency, corrections,
-''' display colour, limits and probe choice.
+''' Range, max hold, zero, relative, filter, sampling frequency, corrections, display colour,
+''' limits and probe choice.
 ''' </summary>
 Public Class SettingsTests
     Inherits Ui

@@ -1,7 +1,7 @@
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
-''' Jobs 1, 2, 3, 13 and 22: start, live reading, unit, language and exit.
+''' Start, live reading, unit, language and exit.
 ''' </summary>
 Public Class StartTests
     Inherits Ui
