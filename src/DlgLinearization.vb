@@ -584,9 +584,9 @@ Public Class DlgLinearization
         PermaL.Write("O")
         Thread.Sleep(2)
         If heating > 0 Then ' heating active
-            buf(0) = CByte(CInt(aoValue And 3840) / 256 + 128)
+            buf(0) = CByte((aoValue And 3840) / 256 + 128)
         Else
-            buf(0) = CByte(CInt(aoValue And 3840) / 256)
+            buf(0) = CByte((aoValue And 3840) / 256)
         End If
         PermaL.Write(buf, 0, 1)
         Thread.Sleep(2)

@@ -19,8 +19,7 @@ Public Class DlgRelative
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         ' Val reads only "." as decimal point and stops at the first non-numeric character, so
         ' "0,523 T" gives 0.523. Text it cannot read gives 0.
-        Dim CurrentValue As Single = CSng(Val(FrmMain.LabelDisplay.Text.Replace(",", ".")))
-        TextRelative.Text = CurrentValue.ToString
+        TextRelative.Text = CSng(Val(FrmMain.LabelDisplay.Text.Replace(",", "."))).ToString
     End Sub
 
     Private Sub TextRelative_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TextRelative.KeyPress

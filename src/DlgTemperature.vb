@@ -55,8 +55,8 @@ Public Class DlgTemperature
             dlgSave.AddExtension = True
             dlgSave.DefaultExt = "txt"
             dlgSave.Filter = "Text Files (*.txt)|*.txt"
-            dlgSave.FileName = (Me.myProbe.GetSerialNumber().ToString() & "temp.txt")
-            If (dlgSave.ShowDialog() <> DialogResult.OK) Then
+            dlgSave.FileName = Me.myProbe.GetSerialNumber().ToString() & "temp.txt"
+            If dlgSave.ShowDialog() <> DialogResult.OK Then
                 Return
             End If
             My.Computer.FileSystem.WriteAllText(dlgSave.FileName, Me.TextList.Text, False, System.Text.Encoding.ASCII)
@@ -67,7 +67,7 @@ Public Class DlgTemperature
         Using dlgOpen As OpenFileDialog = New OpenFileDialog()
             dlgOpen.Filter = "Text Files (*.txt)|*.txt"
             dlgOpen.FileName = My.Settings.FileTemp
-            If (dlgOpen.ShowDialog() <> DialogResult.OK) Then
+            If dlgOpen.ShowDialog() <> DialogResult.OK Then
                 Return
             End If
             Me.TextList.Text = My.Computer.FileSystem.ReadAllText(dlgOpen.FileName)
@@ -94,7 +94,7 @@ Public Class DlgTemperature
             k = Rref * Math.Exp(3300 * (1 / (temps(i) + 273.15F) - 1 / (Tref + 273.15F)))
             ' Same example: 1 + (25 - 75) * -0.00045 = 1.0225.
             Tj = 1 + (Tref - temps(i)) * (-0.00045F)
-            TextList.Text &= (k.ToString("0.0") & vbTab & temps(i).ToString & vbTab & Tj.ToString & vbCrLf)
+            TextList.Text &= k.ToString("0.0") & vbTab & temps(i).ToString & vbTab & Tj.ToString & vbCrLf
         Next
 
 
