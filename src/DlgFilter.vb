@@ -17,7 +17,7 @@ Public Class DlgFilter
         DialogResult = Windows.Forms.DialogResult.Cancel
     End Sub
 
-    Private Sub NumericUpDown1_KeyPress(sender As Object, e As KeyPressEventArgs) Handles NumericUpDownFilter.KeyPress
+    Private Sub NumericUpDownFilter_KeyPress(sender As Object, e As KeyPressEventArgs) Handles NumericUpDownFilter.KeyPress
         ' Only digits and backspace get through, as the point count is a whole number. The
         ' control's range of 2 to 250 still bounds the value.
         If Not (e.KeyChar Like "[0-9]" Or e.KeyChar = vbBack) Then
